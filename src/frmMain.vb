@@ -50,9 +50,9 @@ Public Class frmMain
             If thisDrive.IsReady = True Then
                 ' Name is like "C:\"; the first two characters give "C:". The combo text becomes
                 ' "Label   (C:)", the form cboDrives_TextChanged parses back.
-                textDrives = thisDrive.VolumeLabel & "   (" & thisDrive.Name.Substring(0, 2) & ")"
+                textDrives = thisDrive.VolumeLabel & "   (" & Strings.Left(thisDrive.Name, 2) & ")"
             Else
-                textDrives = "   (" & thisDrive.Name.Substring(0, 2) & ")"
+                textDrives = "   (" & Strings.Left(thisDrive.Name, 2) & ")"
             End If
             cboDrives.Items.Add(textDrives)
 

@@ -1,0 +1,65 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Class ConversionTests
+    Implements IDisposable
+    Private ReadOnly folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(folder, True)
+    End Sub
+
+    ' Runs changeEOL as frmMain.DoConversion does: errorNum zeroed first.
+    Friend Shared Function Convert(fileName As String, outType As EOL_bas.outTypes) As Integer
+        Dim errorNum As Integer = 0
+        EOL_bas.changeEOL(fileName, outType, errorNum, "", "")
+        Return errorNum
+    End Function
+
+    Private Function WriteFile(text As String) As String
+        Dim fileName As String = Path.Combine(folder, "a.txt")
+        File.WriteAllText(fileName, text)
+        Return fileName
+    End Function
+
+    <Fact>
+    Public Sub ConvertsBetweenAllThreeTypesWithBackups()
+        EOL.My.MyProject.Forms.frmMain.chkMakeBackupCopies.Checked = True
+        Dim fileName As String = WriteFile("one" & vbCrLf & "two" & vbCrLf)
+        Assert.Equal(0, Convert(fileName, EOL_bas.outTypes.UNIX))
+        Assert.Equal("one" & vbLf & "two" & vbLf, File.ReadAllText(fileName))
+        Assert.Equal("one" & vbCrLf & "two" & vbCrLf, File.ReadAllText(fileName & ".BAK01"))
+        Assert.Equal(0, Convert(fileName, EOL_bas.outTypes.PC))
+        Assert.Equal("one" & vbCrLf & "two" & vbCrLf, File.ReadAllText(fileName))
+        Assert.Equal("one" & vbLf & "two" & vbLf, File.ReadAllText(fileName & ".BAK02"))
+        Assert.Equal(0, Convert(fileName, EOL_bas.outTypes.MAC))
+        Assert.Equal("one" & vbCr & "two" & vbCr, File.ReadAllText(fileName))
+    End Sub
+
+    <Fact>
+    Public Sub MakesNoBackupWhenBackupsAreOff()
+        EOL.My.MyProject.Forms.frmMain.chkMakeBackupCopies.Checked = False
+        Dim fileName As String = WriteFile("one" & vbCr & "two")
+        Assert.Equal(0, Convert(fileName, EOL_bas.outTypes.PC))
+        Assert.Equal("one" & vbCrLf & "two" & vbCrLf, File.ReadAllText(fileName))
+        Assert.Equal({"a.txt"}, Directory.GetFiles(folder).Select(Function(f) Path.GetFileName(f)))
+    End Sub
+
+    <Fact>
+    Public Sub ReportsAnInputFileThatCannotBeOpened()
+        Dim errorNum As Integer = 0
+        Dim errorText As String = ""
+        EOL_bas.changeEOL(Path.Combine(folder, "missing.txt"), EOL_bas.outTypes.UNIX, errorNum, errorText, "")
+        Assert.Equal(2, errorNum)
+        Assert.StartsWith("Cannot open input file", errorText)
+    End Sub
+
+    <Fact>
+    Public Sub IsBinaryAllowsTextAndControlCodes8To13Only()
+        Assert.False(EOL_bas.isBinary("plain text ~" & Chr(8) & Chr(9) & Chr(11) & Chr(12) & Chr(127)))
+        Assert.False(EOL_bas.isBinary(""))
+        For Each code In {0, 7, 14, 27, 31}
+            Assert.True(EOL_bas.isBinary("a" & Chr(code)), "code " & code)
+        Next
+        Assert.True(EOL_bas.isBinary("caf" & ChrW(233)))
+    End Sub
+End Class
