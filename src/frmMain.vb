@@ -146,14 +146,14 @@ Public Class frmMain
     End Sub
 
 
-    Private Sub cboDrives_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboDrives.TextChanged
+    Private Sub cboDrives_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboDrives.TextChanged, cboDrives.SelectedIndexChanged
         If Me.Visible = False Then Exit Sub
         ' "My Documents" is the last combo item and maps to the user's documents folder instead of
         ' a drive root.
         If cboDrives.Text = myDocumentsName Then
             selectedDrive = myDocumentsPath
         Else
-            selectedDrive = extractDriveLetter(cboDrives.Text) & ":\"
+            selectedDrive = extractDriveLetter(cboDrives.Text) & If(cboDrives.Text.EndsWith(":)"), ":\", "")
         End If
         PopulateTreeView()
     End Sub
