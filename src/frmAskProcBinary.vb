@@ -34,5 +34,6 @@ Friend Class frmAskProcBinary
     End Sub
 
     Private Sub finish()
+        Me.Hide()
     End Sub
 End Class

@@ -53,6 +53,43 @@ Public Class ConversionTests
         Assert.StartsWith("Cannot open input file", errorText)
     End Sub
 
+    Private Function TempFileCount() As Integer
+        Return Directory.GetFiles(Path.GetTempPath(), "*.tmp").Length
+    End Function
+
+    <Fact>
+    Public Sub BinaryFilesFollowTheAnswerGiven()
+        Dim binaryText As String = "a" & Chr(0) & "b" & vbLf
+        Dim fileName As String = WriteFile(binaryText)
+        Dim tempFiles As Integer = TempFileCount()
+        EOL_bas.processBinary = EOL_bas.pbr.noToAll
+        Assert.Equal(0, Convert(fileName, EOL_bas.outTypes.PC))
+        Assert.Equal(binaryText, File.ReadAllText(fileName))
+        Assert.Equal(tempFiles, TempFileCount())
+        EOL_bas.processBinary = EOL_bas.pbr.no
+        Assert.Equal(0, Convert(fileName, EOL_bas.outTypes.PC))
+        Assert.Equal(binaryText, File.ReadAllText(fileName))
+        Assert.Equal(EOL_bas.pbr.unknown, EOL_bas.processBinary)
+        EOL_bas.processBinary = EOL_bas.pbr.yesToAll
+        Assert.Equal(0, Convert(fileName, EOL_bas.outTypes.PC))
+        Assert.Equal("a" & Chr(0) & "b" & vbCrLf, File.ReadAllText(fileName))
+        Assert.Equal(EOL_bas.pbr.yesToAll, EOL_bas.processBinary)
+    End Sub
+
+    <Fact>
+    Public Sub CancelLeavesTheFileUnchanged()
+        Dim fileName As String = WriteFile("one" & vbLf)
+        Dim tempFiles As Integer = TempFileCount()
+        EOL_bas.userCanceled = True
+        Try
+            Assert.Equal(0, Convert(fileName, EOL_bas.outTypes.PC))
+        Finally
+            EOL_bas.userCanceled = False
+        End Try
+        Assert.Equal("one" & vbLf, File.ReadAllText(fileName))
+        Assert.Equal(tempFiles, TempFileCount())
+    End Sub
+
     <Fact>
     Public Sub IsBinaryAllowsTextAndControlCodes8To13Only()
         Assert.False(EOL_bas.isBinary("plain text ~" & Chr(8) & Chr(9) & Chr(11) & Chr(12) & Chr(127)))
