@@ -2,14 +2,14 @@
 
 Public Class ConversionTests
     Implements IDisposable
-    Private ReadOnly folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+    Private ReadOnly folder As String = MainFormTestBase.NewTempFolder()
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Directory.Delete(folder, True)
     End Sub
 
     ' Runs changeEOL as frmMain.DoConversion does: errorNum zeroed first.
-    Friend Shared Function Convert(fileName As String, outType As EOL_bas.outTypes) As Integer
+    Private Shared Function Convert(fileName As String, outType As EOL_bas.outTypes) As Integer
         Dim errorNum As Integer = 0
         EOL_bas.changeEOL(fileName, outType, errorNum, "", "")
         Return errorNum

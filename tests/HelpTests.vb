@@ -1,7 +1,7 @@
 Public Class HelpTests
     <Fact>
     Public Sub HelpContentsStartsHhExeWithTheBuiltHelpFile()
-        Dim folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+        Dim folder As String = MainFormTestBase.NewTempFolder()
         Dim record As String = Path.Combine(folder, "args.txt")
         Dim hh As String = Path.Combine(folder, "hh.exe")
         File.WriteAllText(hh, "#!/bin/sh" & vbLf & "printf '%s' ""$@"" > """ & record & ".part"" && mv """ & record & ".part"" """ & record & """" & vbLf)

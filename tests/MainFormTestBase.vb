@@ -20,13 +20,14 @@ Public MustInherit Class MainFormTestBase
 
     ' Makes a folder holding the named files, dated a day apart, and clicks it in the folder tree.
     Protected Sub OpenFolder(ParamArray names As String())
-        folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+        folder = NewTempFolder()
         For i As Integer = 0 To names.Length - 1
             File.WriteAllText(Path.Combine(folder, names(i)), "text" & vbCrLf)
             File.SetLastWriteTime(Path.Combine(folder, names(i)), New Date(2020, 1, 10).AddDays(i))
         Next
         Dim node As New CMyTreeNode(folder, True) With {.Tag = New DirectoryInfo(folder)}
         Main.TreeView1.Nodes.Add(node)
+        Main.TreeView1.SelectedNode = node
         Raise(Main.TreeView1, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0))
     End Sub
 
@@ -38,7 +39,11 @@ Public MustInherit Class MainFormTestBase
         Return Main.ListView1.SelectedItems.Cast(Of ListViewItem)().Select(Function(item) item.Text).OrderBy(Function(name) name, StringComparer.Ordinal).ToArray()
     End Function
 
-    Public Overridable Sub Dispose() Implements IDisposable.Dispose
+    Friend Shared Function NewTempFolder() As String
+        Return Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
         If folder IsNot Nothing Then Directory.Delete(folder, True)
         Main.Close()
         DeleteSetting(Title, "Startup")

@@ -28,6 +28,18 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub ConvertRewritesTheSelectedFilesAndSelectsThemAgain()
+        OpenFolder("a.txt", "b.txt")
+        SelectByWildcard("a*")
+        Main.optUnix.Checked = True
+        Main.cmdConvert.PerformClick()
+        Assert.Equal("text" & vbLf, File.ReadAllText(Path.Combine(folder, "a.txt")))
+        Assert.Equal("text" & vbCrLf, File.ReadAllText(Path.Combine(folder, "b.txt")))
+        Assert.Equal({"a.txt"}, SelectedNames())
+        Assert.True(Main.Enabled)
+    End Sub
+
+    <Fact>
     Public Sub SelectAllSelectsEveryFileAndEnablesConvert()
         OpenFolder("a.txt", "b.txt")
         Assert.False(Main.cmdConvert.Enabled)
