@@ -94,7 +94,7 @@ Module EOL_bas
         fIn = Nothing
         Try
             ' GetTempFileName creates an empty file on disk, which is why Finally removes a
-            ' zero-length temp file left behind by an early exit.
+            ' temp file left behind by an early exit.
             fTemp = System.IO.Path.GetTempFileName
             'Setup outEOL to be written to file
             Select Case outType
@@ -141,7 +141,7 @@ Module EOL_bas
                 Dim LFloc As Integer = sampleString.IndexOf(LF)
 
                 'perform actions to check for input file type
-                If LFloc = CRloc + 1 Then
+                If CRloc >= 0 And LFloc = CRloc + 1 Then
                     whichType = inTypes.PC 'Found a CRLF
                 ElseIf (LFloc = -1) And (CRloc >= 0) Then
                     whichType = inTypes.MAC 'Only Found a CR
@@ -168,7 +168,11 @@ Module EOL_bas
             End With
             'this code performs the actual processing
             Try
-                fIn = New System.IO.StreamReader(fileName)
+                ' Latin-1 maps each byte to one character and back, so bytes of any code page
+                ' or a binary file pass unchanged. A byte order mark selects its own encoding,
+                ' which Peek detects before the writer below takes it.
+                fIn = New System.IO.StreamReader(fileName, System.Text.Encoding.GetEncoding(28591), True)
+                fIn.Peek()
             Catch ex As Exception
                 errorNum = 2
                 errorText = "Cannot open input file '" & fileName & "':"
@@ -177,9 +181,8 @@ Module EOL_bas
             End Try
 
             Try
-                ' StreamWriter(path) writes UTF-8 without a byte order mark, whatever encoding
-                ' the input had.
-                fOutStream = New System.IO.StreamWriter(fTemp)
+                ' The output keeps the input's encoding.
+                fOutStream = New System.IO.StreamWriter(fTemp, False, fIn.CurrentEncoding)
             Catch ex As Exception
                 errorNum = 3
                 errorText = "Cannot open a temporary work file: '" & fTemp & "'."
@@ -345,9 +348,6 @@ Module EOL_bas
             End Try
 
             'Return to calling program
-            If processBinary = pbr.yes Then
-                processBinary = pbr.unknown
-            End If
             Exit Sub
 
         Catch ex As Exception
@@ -355,15 +355,19 @@ Module EOL_bas
             errorText = "Error while processing """ & fileName & """:"
             systemErrDesc = ex.Message
         Finally
+            If processBinary = pbr.yes Then
+                processBinary = pbr.unknown
+            End If
             If fOutStream IsNot Nothing Then
                 fOutStream.Close()
             End If
             If fIn IsNot Nothing Then
                 fIn.Close()
             End If
-            'Don't keep a zero-length temp file
+            'Don't keep a temp file, unless it could not be deleted (7) or holds the only
+            'converted copy that error 8 names
             If IO.File.Exists(fTemp) Then
-                If My.Computer.FileSystem.GetFileInfo(fTemp).Length = 0 Then
+                If My.Computer.FileSystem.GetFileInfo(fTemp).Length = 0 Or (errorNum <> 7 And errorNum <> 8) Then
                     Kill(fTemp)
                 End If
             End If

@@ -11,6 +11,7 @@ Friend Class frmAskProcBinary
 		' Cancel records noToAll as well as flagging userCanceled.
 		userCanceled = True
 		processBinary = pbr.noToAll
+		finish()
 	End Sub
 	
     Private Sub cmdNo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdNo.Click

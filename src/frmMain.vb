@@ -258,7 +258,7 @@ Public Class frmMain
 
     Private Sub ListViewColumnClick(ByVal eventSender As System.Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles ListView1.ColumnClick
         If Me.sortColumn = -1 Then
-            sortColumn = 0
+            sortColumn = e.Column
             ListView1.Sorting = SortOrder.Descending
         Else
             If (e.Column <> sortColumn) Then
@@ -459,8 +459,9 @@ Public Class frmMain
         Me.ListView1.Items.Clear()
 
         ' The listing is rebuilt the same way as in NodeMouseClick, skipping hidden files, so
-        ' converted files show their new modified times.
-        dirInfo = oNode.Tag
+        ' converted files show their new modified times. The folder is the one last clicked,
+        ' which an expand-glyph click leaves unselected.
+        dirInfo = New System.IO.DirectoryInfo(selectedDirPath)
         item = Nothing
         For Each fi In dirInfo.GetFiles
             If (fi.Attributes And FileAttributes.Hidden) = FileAttributes.Hidden Then
@@ -586,8 +587,14 @@ Continue_Renamed:
         Public Function Compare(ByVal x As Object,
                 ByVal y As Object) As Integer Implements IComparer.Compare
             Dim returnVal As Integer = -1
-            returnVal = String.Compare(CType(x, ListViewItem).SubItems(col).Text,
+            If col = 1 Then
+                ' The date column is compared as dates, not as text.
+                returnVal = Date.Compare(CDate(CType(x, ListViewItem).SubItems(col).Text),
+                                  CDate(CType(y, ListViewItem).SubItems(col).Text))
+            Else
+                returnVal = String.Compare(CType(x, ListViewItem).SubItems(col).Text,
                                   CType(y, ListViewItem).SubItems(col).Text)
+            End If
 
             ' Descending order is the ascending result negated.
             If (Me.order = SortOrder.Descending) Then

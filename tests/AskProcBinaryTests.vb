@@ -17,7 +17,7 @@ Public Class AskProcBinaryTests
         EOL_bas.processBinary = EOL_bas.pbr.unknown
         dialog.Show()
         dialog.cmdBinaryCancel.PerformClick()
-        dialog.Hide()
+        Assert.False(dialog.Visible)
         Assert.True(EOL_bas.userCanceled)
         EOL_bas.userCanceled = False
         Assert.Equal(EOL_bas.pbr.noToAll, EOL_bas.processBinary)

@@ -33,6 +33,9 @@ Public Class ConversionTests
         Assert.Equal("one" & vbLf & "two" & vbLf, File.ReadAllText(fileName & ".BAK02"))
         Assert.Equal(0, Convert(fileName, EOL_bas.outTypes.MAC))
         Assert.Equal("one" & vbCr & "two" & vbCr, File.ReadAllText(fileName))
+        File.WriteAllText(fileName, "one" & vbCrLf, Text.Encoding.Unicode)
+        Assert.Equal(0, Convert(fileName, EOL_bas.outTypes.UNIX))
+        Assert.Equal(Text.Encoding.Unicode.GetPreamble().Concat(Text.Encoding.Unicode.GetBytes("one" & vbLf)), File.ReadAllBytes(fileName))
     End Sub
 
     <Fact>
@@ -74,6 +77,9 @@ Public Class ConversionTests
         Assert.Equal(0, Convert(fileName, EOL_bas.outTypes.PC))
         Assert.Equal("a" & Chr(0) & "b" & vbCrLf, File.ReadAllText(fileName))
         Assert.Equal(EOL_bas.pbr.yesToAll, EOL_bas.processBinary)
+        File.WriteAllBytes(fileName, {&H63, &HE9, &HFF, &HD, &HA})
+        Assert.Equal(0, Convert(fileName, EOL_bas.outTypes.UNIX))
+        Assert.Equal(New Byte() {&H63, &HE9, &HFF, &HA}, File.ReadAllBytes(fileName))
     End Sub
 
     <Fact>

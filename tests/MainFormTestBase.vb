@@ -23,7 +23,7 @@ Public MustInherit Class MainFormTestBase
         folder = NewTempFolder()
         For i As Integer = 0 To names.Length - 1
             File.WriteAllText(Path.Combine(folder, names(i)), "text" & vbCrLf)
-            File.SetLastWriteTime(Path.Combine(folder, names(i)), New Date(2020, 1, 10).AddDays(i))
+            File.SetLastWriteTime(Path.Combine(folder, names(i)), New Date(2019, 12, 31).AddDays(i))
         Next
         Dim node As New CMyTreeNode(folder, True) With {.Tag = New DirectoryInfo(folder)}
         Main.TreeView1.Nodes.Add(node)

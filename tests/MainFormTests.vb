@@ -30,6 +30,8 @@ Public Class MainFormTests
     <Fact>
     Public Sub ConvertRewritesTheSelectedFilesAndSelectsThemAgain()
         OpenFolder("a.txt", "b.txt")
+        ' The folder was opened by its expand glyph, so another folder stays selected.
+        Main.TreeView1.SelectedNode = Main.TreeView1.Nodes(0)
         SelectByWildcard("a*")
         Main.optUnix.Checked = True
         Main.cmdConvert.PerformClick()
@@ -54,11 +56,11 @@ Public Class MainFormTests
     Public Sub ColumnClicksSortTheFileList()
         OpenFolder("b.txt", "c.txt", "a.txt")
         Raise(Main.ListView1, "OnColumnClick", New ColumnClickEventArgs(1))
-        Assert.Equal({"c.txt", "b.txt", "a.txt"}, ListedNames())
+        Assert.Equal({"a.txt", "c.txt", "b.txt"}, ListedNames())
         Raise(Main.ListView1, "OnColumnClick", New ColumnClickEventArgs(1))
         Assert.Equal({"b.txt", "c.txt", "a.txt"}, ListedNames())
-        Raise(Main.ListView1, "OnColumnClick", New ColumnClickEventArgs(1))
-        Assert.Equal({"a.txt", "c.txt", "b.txt"}, ListedNames())
+        Raise(Main.ListView1, "OnColumnClick", New ColumnClickEventArgs(0))
+        Assert.Equal({"a.txt", "b.txt", "c.txt"}, ListedNames())
     End Sub
 
     <Fact>
