@@ -398,7 +398,6 @@ Public Class frmMain
         Dim fi As System.IO.FileInfo
         Dim strFILENAME As String
         Dim allNames() As String
-        Dim oNode As CMyTreeNode
         Dim dirInfo As System.IO.DirectoryInfo
         Dim firstOne As Boolean = True
         Dim item As ListViewItem
@@ -446,7 +445,6 @@ Public Class frmMain
         If firstOne Then
             MsgBox("Please select a file or files" & vbLf & "to be converted.", MsgBoxStyle.Information, Nothing)
         End If
-        oNode = TreeView1.SelectedNode
         ' Selected names are stored at their old item index. The list is rebuilt from disk below,
         ' so reselection has to go by name, not by index.
         ReDim allNames(Me.ListView1.Items.Count * 10)
