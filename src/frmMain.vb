@@ -531,7 +531,7 @@ Public Class frmMain
                             cp(pp, 1) += 1
                             textIndex = cp(pp, 1)
                             pp += 1
-                            GoTo Continue_Renamed
+                            GoTo ContinueMatching
                         End If
                         Return False
                     End If
@@ -548,7 +548,7 @@ Public Class frmMain
                             cp(pp, 1) += 1
                             textIndex = cp(pp, 1)
                             pp += 1
-                            GoTo Continue_Renamed
+                            GoTo ContinueMatching
                         End If
                         Return False
                     End If
@@ -558,7 +558,7 @@ Public Class frmMain
                 If textIndex <= textLen Then textIndex += 1
                 If wildIndex <= wildLen Then wildIndex += 1
             End If
-Continue_Renamed:
+ContinueMatching:
         Loop
         Return True
 
