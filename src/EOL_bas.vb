@@ -292,8 +292,8 @@ Module EOL_bas
                     Exit Sub
                 End Try
                 result = MsgBox("The current file is canceled." & vbLf & "Continue with other files?", vbQuestion + vbYesNo, frmMain.Text)
-                ' 6 is MsgBoxResult.Yes. Answering No leaves userCanceled set.
-                If result = 6 Then
+                ' Answering No leaves userCanceled set.
+                If result = MsgBoxResult.Yes Then
                     userCanceled = False
                 End If
                 Exit Sub

@@ -340,7 +340,7 @@ Public Class frmMain
         Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
         ' Enter applies the wildcard at once and is then swallowed by setting KeyChar to 0 and
         ' Handled.
-        If KeyAscii = 13 Then
+        If KeyAscii = Keys.Return Then
             updateFileListPerWildcards()
             txtWildText.SelectionStart = 0
             txtWildText.SelectionLength = txtWildText.Text.Length
