@@ -209,7 +209,7 @@ Public Class frmMain
         Dim sError As String
 
         Try
-            Dim result As Integer = Shell(fullFilePath, AppWinStyle.NormalFocus)
+            Shell(fullFilePath, AppWinStyle.NormalFocus)
         Catch ex As Exception
             sError = "Error: Cannot run HTML Help program 'hh.exe':" & vbLf & ex.Message
             MsgBox(sError, MsgBoxStyle.Exclamation, Me.Text)
@@ -413,7 +413,7 @@ Public Class frmMain
 
             strFullFilename = My.Computer.FileSystem.CombinePath(selectedDirPath, strFILENAME)
             frmProgress.lblFilename.Text = strFILENAME
-            frmProgress.lblLineData.Text = CStr(1)
+            frmProgress.lblLineData.Text = "1"
             frmProgress.lblFromType.Text = "From File Type:"
             frmProgress.BringToFront()
             System.Windows.Forms.Application.DoEvents()
