@@ -203,13 +203,13 @@ Public Class frmMain
 
 
     Private Sub hlpHelpContents_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles hlpHelpContents.Click
-        Dim fullFilePath As String
+        Dim helpCommand As String
         ' The help file path is quoted so an install folder containing spaces stays one argument.
-        fullFilePath = "hh.exe """ & My.Computer.FileSystem.CombinePath(My.Application.Info.DirectoryPath, "EOL.chm") & """"
+        helpCommand = "hh.exe """ & My.Computer.FileSystem.CombinePath(My.Application.Info.DirectoryPath, "EOL.chm") & """"
         Dim sError As String
 
         Try
-            Shell(fullFilePath, AppWinStyle.NormalFocus)
+            Shell(helpCommand, AppWinStyle.NormalFocus)
         Catch ex As Exception
             sError = "Error: Cannot run HTML Help program 'hh.exe':" & vbLf & ex.Message
             MsgBox(sError, MsgBoxStyle.Exclamation, Me.Text)
