@@ -403,7 +403,7 @@ Public Class frmMain
         Dim item As ListViewItem
         Dim listItem As String
         Dim strFullFilename As String
-        Dim lineData As String
+        Dim systemErrDesc As String
         For Each item In ListView1.SelectedItems
             ' firstOne stays True only when no item was selected, which triggers the "Please
             ' select" message after the loop.
@@ -425,14 +425,14 @@ Public Class frmMain
                 If response <> MsgBoxResult.Yes Then Exit For
             Else
                 ' i is zeroed before the call and read afterwards; a value above 0 is treated as
-                ' an error, and strErr and lineData are shown in the message.
+                ' an error, and strErr and systemErrDesc are shown in the message.
                 i = 0
 
                 strErr = "No Error"
-                lineData = ""
-                changeEOL(strFullFilename, outType, i, strErr, lineData)
+                systemErrDesc = ""
+                changeEOL(strFullFilename, outType, i, strErr, systemErrDesc)
                 If i > 0 Then
-                    sError = "An error occurred on file" & vbLf & "'" & strFILENAME & "':" & vbLf & strErr & vbLf & lineData & vbLf & "Continue with other files?"
+                    sError = "An error occurred on file" & vbLf & "'" & strFILENAME & "':" & vbLf & strErr & vbLf & systemErrDesc & vbLf & "Continue with other files?"
                     Dim iResponse As MsgBoxResult = MsgBox(sError, MsgBoxStyle.YesNo, Me.Text)
                     If iResponse = MsgBoxResult.No Then
                         Exit For
