@@ -26,8 +26,8 @@ Public Class frmMain
         ShowStartupWarningToolStripMenuItem.Checked = Not CBool(GetSetting(My.Application.Info.Title, "Startup", "SuppressWarning", CStr(False)))
 
         chkMakeBackupCopies.Checked = GetSetting(My.Application.Info.Title, "Startup", "BackupOriginals", CStr(True))
-        ' While the form is hidden, cboDrives_TextChanged exits early, so setting cboDrives.Text
-        ' below doesn't rebuild the tree. PopulateTreeView is then run once, explicitly.
+        ' While the form is hidden, cboDrives_SelectedIndexChanged exits early, so setting
+        ' cboDrives.Text below doesn't rebuild the tree. PopulateTreeView is then run once, explicitly.
         Me.Visible = False
 
         Me.WindowState = GetSetting(My.Application.Info.Title, "Startup", "WindowState", 0)
@@ -49,7 +49,7 @@ Public Class frmMain
             ' ready, such as an empty optical drive.
             If thisDrive.IsReady = True Then
                 ' Name is like "C:\"; the first two characters give "C:". The combo text becomes
-                ' "Label   (C:)", the form cboDrives_TextChanged parses back.
+                ' "Label   (C:)", the form cboDrives_SelectedIndexChanged parses back.
                 textDrives = thisDrive.VolumeLabel & "   (" & Strings.Left(thisDrive.Name, 2) & ")"
             Else
                 textDrives = "   (" & Strings.Left(thisDrive.Name, 2) & ")"
@@ -146,7 +146,7 @@ Public Class frmMain
     End Sub
 
 
-    Private Sub cboDrives_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboDrives.TextChanged, cboDrives.SelectedIndexChanged
+    Private Sub cboDrives_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboDrives.SelectedIndexChanged
         If Me.Visible = False Then Exit Sub
         ' "My Documents" is the last combo item and maps to the user's documents folder instead of
         ' a drive root.
